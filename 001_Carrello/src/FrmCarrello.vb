@@ -104,6 +104,9 @@ Public Class FrmCarrello
         Shape6.BackColor = Colore
 
         frmDigitalIO.Show()
+        ' Under Mono a form's window maps only once its Load returns, and this Load never returns: hidden first,
+        ' the form is mapped by Show at once.
+        Me.Hide()
         Me.Show()
 
         '====================Inizializzazione mocchine===============================
