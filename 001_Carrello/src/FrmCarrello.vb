@@ -99,7 +99,7 @@ Public Class FrmCarrello
         TimerPalle.Enabled = True
 
         Dim Colore As System.Drawing.Color
-        Colore.FromArgb(14734326)
+        Colore = System.Drawing.ColorTranslator.FromOle(14734326)
         Shape5.BackColor = Colore
         Shape6.BackColor = Colore
 

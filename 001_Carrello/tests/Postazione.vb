@@ -11,6 +11,7 @@ Public Class Postazione
 
     Public Sub New(ByVal Posizione As String, ByVal Pezzo As Boolean)
         Filo = New Thread(AddressOf Mostra)
+        Filo.SetApartmentState(ApartmentState.STA)
         Filo.Start()
         Rispondi("OK", Posizione)
         Rispondi(If(Pezzo, "Yes", "No"))

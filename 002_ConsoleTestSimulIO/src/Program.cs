@@ -32,8 +32,10 @@ namespace ConsoleTestSimulIO
         static void Main(string[] args)
         {
             Thread TAc = new Thread(Mostra);
+            TAc.SetApartmentState(ApartmentState.STA);
             TAc.Start();
             System.Threading.Thread.Sleep(3000);
+            while (IO == null) System.Threading.Thread.Sleep(100);
 
             Byte indietro=24;//00011000
             Byte avanti=8;   //00001000
