@@ -116,8 +116,8 @@ Public Class FrmCarrello
         With Carrello
             .Text = "Posizione Carrello"
             .Lenght = 5
-            .ForwardSpeed = 1.5
-            .BackwardSpeed = 0.7
+            .ForwardSpeed = velocitàVuoto
+            .BackwardSpeed = velocitàPieno
             .SpeedVariability = 20
             .PosInfSensor = 0.3
             .PosSupSensor = 4.7
@@ -255,7 +255,7 @@ Public Class FrmCarrello
     Public Sub SistemaGrafica()
         ' Maps position 0..5 onto pixels 32..360. Example: position 2.5 gives 328 * 0.5 + 32 =
         ' 196.
-        Frame1.Left = DistanzaInPixel * (Carrello.Position / Carrello.Lenght) + 32
+        Frame1.Left = DistanzaInPixel * (Carrello.Position / Carrello.Lenght) + LeftFinecorsa
         If PalleInSerbatoio > 0 Then
             picPallaSerbatoio.Visible = True
         Else
@@ -299,7 +299,7 @@ Public Class FrmCarrello
             ' Closing the hopper gate re-arms the drop of the next part.
             DeveAncoraCadere = True
         End If
-        If frmDigitalIO.StatoCanali(15).Stato Then
+        If frmDigitalIO.StatoCanali(ApriParatia).Stato Then
             ShpParatia.BackColor = System.Drawing.Color.White
         Else
             ShpParatia.BackColor = System.Drawing.Color.Black
