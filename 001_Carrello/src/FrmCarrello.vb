@@ -122,17 +122,13 @@ Public Class FrmCarrello
             .PosInfSensor = 0.3
             .PosSupSensor = 4.7
             .SensorType = "proximity"
-            Dim Posizione As Single
             ' Val gives 0 for empty or non-numeric input, so Cancel starts the cart at 0%.
-            Posizione = Val(InputBox("Posizione iniziale in %"))
-            .IniPercentPos = Posizione
+            .IniPercentPos = Val(InputBox("Posizione iniziale in %"))
             .AssignLogControl = txtLog
             .ErrorNotification = True
         End With
-        Dim Prova As Single
         ' DefaultButton2 makes No the default answer.
-        Prova = MsgBox("Pezzo presente inizialmente?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
-        If Prova = MsgBoxResult.Yes Then
+        If MsgBox("Pezzo presente inizialmente?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
             ' Goes through the property so the speed matches the load. That is why it comes after
             ' Carrello is created.
             PallaInCarrello = True
