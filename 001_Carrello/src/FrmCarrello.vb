@@ -156,7 +156,7 @@ Public Class FrmCarrello
         Dim acceleraComandata As Boolean
         Dim acceleraEmergenza As Boolean
 
-        Dim EraLibero, EraScarico, EraMaccMontaggio As Boolean
+        Dim EraContainer, EraScarico, EraPresenzaPezzo As Boolean
         Dim ParallelaModificato As Boolean
 
         ' This loop has no exit. The program stops only through End in the handlers.
@@ -219,13 +219,13 @@ Public Class FrmCarrello
             frmDigitalIO.CopyBit(PresenzaPezzo, PallaInCarrello)
 
             ' And binds tighter than Or, so this reads as: rising edge of input 0, or rising edge
-            ' of input 1, or any change of input 2. Example: EraLibero False and input 0 now True
+            ' of input 1, or any change of input 2. Example: EraContainer False and input 0 now True
             ' gives True; input 0 going True to False gives False.
-            ParallelaModificato = ((EraLibero <> frmDigitalIO.StatoCanali(FinecorsaContainer).Stato) And Not EraLibero) Or (EraScarico <> frmDigitalIO.StatoCanali(FinecorsaScarico).Stato) And Not EraScarico Or (EraMaccMontaggio <> frmDigitalIO.StatoCanali(PresenzaPezzo).Stato)
+            ParallelaModificato = ((EraContainer <> frmDigitalIO.StatoCanali(FinecorsaContainer).Stato) And Not EraContainer) Or (EraScarico <> frmDigitalIO.StatoCanali(FinecorsaScarico).Stato) And Not EraScarico Or (EraPresenzaPezzo <> frmDigitalIO.StatoCanali(PresenzaPezzo).Stato)
 
-            EraLibero = frmDigitalIO.StatoCanali(FinecorsaContainer).Stato
+            EraContainer = frmDigitalIO.StatoCanali(FinecorsaContainer).Stato
             EraScarico = frmDigitalIO.StatoCanali(FinecorsaScarico).Stato
-            EraMaccMontaggio = frmDigitalIO.StatoCanali(PresenzaPezzo).Stato
+            EraPresenzaPezzo = frmDigitalIO.StatoCanali(PresenzaPezzo).Stato
             ' The interrupt lasts exactly one loop pass. The pass after it is raised always clears
             ' it, and any edge seen during that pass is lost because the Era values are still
             ' updated above.
