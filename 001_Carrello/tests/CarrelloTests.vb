@@ -6,7 +6,7 @@ Public Class CarrelloTests
     Const Motore As Byte = 8, VersoSerbatoio As Byte = 16, ApriSerbatoio As Byte = 32, ApriScarico As Byte = 128
 
     <Fact>
-    Public Sub J1_AvvioAllaPosizioneDataConIlPezzo()
+    Public Sub AvvioAllaPosizioneDataConIlPezzo()
         Using P As New Postazione("20", True)
             ' 328 * 20 % + 32 pixels.
             Assert.Equal(98, P.Stazione.Frame1.Left)
@@ -21,7 +21,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J2_J10_PrimoPezzoDopo5SecondiEResetSvuotaIlSerbatoio()
+    Public Sub PrimoPezzoDopo5SecondiEResetSvuotaIlSerbatoio()
         Dim Orologio As Stopwatch = Stopwatch.StartNew()
         Using P As New Postazione("20", False)
             Postazione.Attendi(Function() P.Stazione.LblPalleInSerbatoio.Text = "1")
@@ -35,7 +35,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J3_J7_InizioPortaIlCarrelloAiFinecorsa()
+    Public Sub InizioPortaIlCarrelloAiFinecorsa()
         Using P As New Postazione("50", False)
             P.Parallela("Yes")
             Postazione.Attendi(Function() P.Stazione.chkParallela.ForeColor = Color.Green)
@@ -49,7 +49,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J4_IlPezzoCadeNelCarrelloSoloAlFinecorsa()
+    Public Sub IlPezzoCadeNelCarrelloSoloAlFinecorsa()
         Using P As New Postazione("100", False)
             P.Parallela("Yes")
             P.Premi(P.Stazione.cmdInizio)
@@ -70,7 +70,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J5_J9_ScaricoAlFinecorsaEShuttleMostraIlLog()
+    Public Sub ScaricoAlFinecorsaEShuttleMostraIlLog()
         Using P As New Postazione("0", True)
             P.Parallela("Yes")
             P.Premi(P.Stazione.cmdInizio)
@@ -86,7 +86,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J6_J7_InterruptForzatoSullaPortaSenzaUscitaParallela()
+    Public Sub InterruptForzatoSullaPortaSenzaUscitaParallela()
         Using P As New Postazione("50", False)
             P.Parallela("No")
             Postazione.Attendi(Function() Not P.Stazione.chkParallela.Checked)
@@ -99,7 +99,7 @@ Public Class CarrelloTests
     End Sub
 
     <Fact>
-    Public Sub J8_RetryProsegueIgnoreTaceFinoAlReset()
+    Public Sub RetryProsegueIgnoreTaceFinoAlReset()
         Using P As New Postazione("50", False)
             P.Premi(P.Stazione.cmdInizio)
             P.IO.Out(1, ApriScarico)
